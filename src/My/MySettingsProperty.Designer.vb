@@ -1,0 +1,12 @@
+Namespace My
+    <Global.System.Diagnostics.DebuggerNonUserCode()> _
+    <Global.Microsoft.VisualBasic.HideModuleName()> _
+    Friend Module MySettingsProperty
+        <Global.System.ComponentModel.Design.HelpKeyword("My.Settings")> _
+        Friend ReadOnly Property Settings() As MySettings
+            Get
+                Return MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
