@@ -6,11 +6,11 @@ Public Class Form_setting
     Dim I, J As Integer
     Dim Nb_cam As Integer
     Dim nbtick As Integer
-    Dim T640 As New Size
-    Dim T480 As New Size
-    Dim T320 As New Size
-    Dim T800 As New Size
-    Dim T1024 As New Size
+    Dim T640 As New Size(640, 480)
+    Dim T480 As New Size(480, 360)
+    Dim T320 As New Size(320, 240)
+    Dim T800 As New Size(800, 600)
+    Dim T1024 As New Size(1024, 780)
     ''' <summary>
     ''' Runs on every activation, not once. A setting string that matches none of the options leaves
     ''' the radio buttons as they were.

@@ -104,8 +104,6 @@ Public Class vcs
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then
             Me.Hide()
         End If
-
-        Me.AutoSize = True
     End Sub
 
 
