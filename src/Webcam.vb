@@ -128,7 +128,8 @@ Public Class Webcam
         Dim declenche As Boolean = False
         If Mvm_on Then declenche = Mouvement(Frame)
         If Periodique Then
-            Dim heure As TimeSpan = Now.TimeOfDay
+            ' To the minute, as the hours are set: an end at 20:00 takes the whole minute 20:00.
+            Dim heure As New TimeSpan(Now.Hour, Now.Minute, 0)
             If heure >= H_debut And heure <= H_fin And (Now - Derniere_periodique).TotalSeconds >= Periode Then
                 Derniere_periodique = Now
                 declenche = True

@@ -51,8 +51,8 @@ Module Outils
     End Function
 
     ''' <summary>Raises a control's protected event method, e.g. Cliquer(b) runs b's Click handlers.</summary>
-    Public Sub Lever(ByVal objet As Object, ByVal methode As String)
-        objet.GetType().GetMethod(methode, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(objet, New Object() {EventArgs.Empty})
+    Public Sub Lever(ByVal objet As Object, ByVal methode As String, Optional ByVal args As EventArgs = Nothing)
+        objet.GetType().GetMethod(methode, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(objet, New Object() {If(args, EventArgs.Empty)})
     End Sub
 
     Public Sub Cliquer(ByVal bouton As Control)
@@ -62,6 +62,23 @@ Module Outils
     Public Sub Activer(ByVal fenetre As Form)
         Lever(fenetre, "OnActivated")
     End Sub
+
+    ''' <summary>Starts a server of Debian's python3 and waits for its port; Kill stops it.</summary>
+    Public Function Serveur(ByVal port As Integer, ByVal arguments As String) As Process
+        Dim processus As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", arguments) With {.UseShellExecute = False})
+        Dim fin As Date = Now.AddSeconds(10)
+        Do
+            Try
+                Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Return processus
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop While Now < fin
+        processus.Kill()
+        Throw New TimeoutException("No server on port " & port)
+    End Function
 
     ''' <summary>An empty folder of its own under the system's temporary folder.</summary>
     Public Function Dossier_temporaire() As String
