@@ -24,7 +24,7 @@ Public Class DemarrageTests
                      Ini_ecriture_bool(True, reglages.Out_FTP, 9)
                      Ini_ecriture_string("Bip.wav", reglages.Audio_file, 2)
                      Assert.Equal(640, Ini_lecture_integer(reglages.Cam_resol_x, 3))
-                     Assert.Equal(0, Ini_lecture_integer(reglages.Cam_resol_x, 4))
+                     Assert.Equal(0, Ini_lecture_integer(reglages.Cam_resol_x, 7))
                      Assert.True(Ini_lecture_bool(reglages.Out_FTP, 9))
                      Assert.False(Ini_lecture_bool(reglages.Out_FTP, 8))
                      Assert.Equal("Bip.wav", Ini_lecture_string(reglages.Audio_file, 2))
