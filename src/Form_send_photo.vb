@@ -102,6 +102,7 @@ Public Class Form_send_photo
         For u = 1 To 9
             ' -1 never equals a real hour, so the first hourly copy per camera always goes out.
             FTP_last_heure(u) = -1
+            LAN_last_heure(u) = -1
         Next
         ' Logging starts on, so the button shows the "off" label that the next click applies.
         journal_on = True

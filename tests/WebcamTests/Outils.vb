@@ -13,7 +13,10 @@ Module Outils
             Dim fil As New Threading.Thread(Sub()
                                                 porteur = New Form
                                                 Dim poignee As IntPtr = porteur.Handle
-                                                Appli.MySettings.Default.Reset()
+                                                ' Every setting back to its default, whatever earlier runs saved.
+                                                For Each propriete As Configuration.SettingsProperty In Appli.MySettings.Default.Properties
+                                                    Appli.MySettings.Default(propriete.Name) = New Configuration.SettingsPropertyValue(propriete).PropertyValue
+                                                Next
                                                 pret.Set()
                                                 Application.Run()
                                             End Sub)
@@ -65,7 +68,8 @@ Module Outils
 
     ''' <summary>Starts a server of Debian's python3 and waits for its port; Kill stops it.</summary>
     Public Function Serveur(ByVal port As Integer, ByVal arguments As String) As Process
-        Dim processus As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", arguments) With {.UseShellExecute = False})
+        Dim processus As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", arguments) With {.UseShellExecute = False, .RedirectStandardError = True})
+        processus.BeginErrorReadLine()
         Dim fin As Date = Now.AddSeconds(10)
         Do
             Try
