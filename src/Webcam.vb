@@ -25,6 +25,7 @@ Public Class Webcam
     Dim Depart, Derniere_periodique As Date
     Dim Precedente(,) As Integer
     Dim Num_photo As Integer
+    Dim Taille_voulue As Size
 
     Private Sub Webcam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Nom_camera.Text = My.Settings.Item("Nom_cam" & Info_camera.Numero_Objet_cam)
@@ -80,6 +81,15 @@ Public Class Webcam
         Controles.Visible = (vue = "Tous" Or vue = "VideoControles" Or vue = "PhotosControles")
         Controles.SetBounds(0, ecran.Height, largeur, Controles.Height)
         ClientSize = New Size(largeur, ecran.Height + If(Controles.Visible, Controles.Height, 0))
+        Taille_voulue = Size
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a late window message can bring back the size that Mise_en_page's docking gave
+    ''' the window; undocked, it keeps the size of what it shows.
+    ''' </summary>
+    Private Sub Webcam_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+        If Dock = DockStyle.None And Not Taille_voulue.IsEmpty And Size <> Taille_voulue Then Size = Taille_voulue
     End Sub
 
     ''' <summary>

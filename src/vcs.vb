@@ -67,6 +67,10 @@ Public Class vcs
     End Sub
 
     Private Sub Fermeture()
+        ' Mono's Application.Exit raises FormClosing again, which calls back here.
+        Static fermeture_en_cours As Boolean
+        If fermeture_en_cours Then Exit Sub
+        fermeture_en_cours = True
         My.Settings.vcs_size = Me.Size
         My.Settings.vcs_position = Me.Location
         'Enregistrer la position
