@@ -80,6 +80,7 @@ Public Class Webcam
         If photo Then largeur += ecran.Width
         Controles.Visible = (vue = "Tous" Or vue = "VideoControles" Or vue = "PhotosControles")
         Controles.SetBounds(0, ecran.Height, largeur, Controles.Height)
+        Taille_voulue = Size.Empty
         ClientSize = New Size(largeur, ecran.Height + If(Controles.Visible, Controles.Height, 0))
         Taille_voulue = Size
     End Sub
