@@ -71,4 +71,18 @@ Public Class DemarrageTests
                      Assert.Equal("Program", principale.Program.Text)
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Le_double_clic_sur_l_icone_ramene_la_fenetre_cachee()
+        Executer(Sub()
+                     Demarrer()
+                     Dim principale As vcs = Appli.MyProject.Forms.vcs
+                     ' Minimising hides the window (seen under a window manager; Xvfb alone has none).
+                     principale.Hide()
+                     principale.GetType().GetMethod("NotifyIcon1_MouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+                         .Invoke(principale, New Object() {principale.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+                     Assert.True(principale.Visible)
+                     Assert.Equal(FormWindowState.Normal, principale.WindowState)
+                 End Sub)
+    End Sub
 End Class
