@@ -6,8 +6,11 @@ Public Class CameraTests
                      Demarrer()
                      Dim reglages = Appli.MySettings.Default
                      Dim fenetre As Webcam = Objet_cam(1)
-                     Webcam_form_focus = fenetre
+                     Webcam_form_focus = Nothing
+                     Cliquer(fenetre.Settings)
+                     Assert.Same(fenetre, Webcam_form_focus)
                      Dim choix As Select_cam = Appli.MyProject.Forms.Select_cam
+                     Assert.True(choix.Visible)
                      Activer(choix)
                      Assert.Equal(New Object() {"Moving scene", "Still scene"}, choix.ComboBox1.Items.Cast(Of Object).ToArray())
                      Ini_ecriture_integer(640, reglages.Cam_resol_x, 1)
@@ -21,6 +24,7 @@ Public Class CameraTests
                      Assert.True(fenetre.Starter.Enabled And fenetre.Title.Enabled)
                      ' The device's frames reach the live picture.
                      Assert.True(Attendre(Function() fenetre.PictureBox_cam.Image IsNot Nothing, 3))
+                     Cliquer(choix.Cancel)
                  End Sub)
     End Sub
 
@@ -128,6 +132,12 @@ Public Class CameraTests
                      Assert.True(Ini_lecture_bool(reglages.Out_FTP, 1))
                      reglages.Mvm_detect = Nothing
                      reglages.Out_FTP = Nothing
+                     ' Title swaps the colours of this camera's title.
+                     Cliquer(fenetre.Title)
+                     Assert.True(Ini_lecture_bool(reglages.Date_col_inv, 1))
+                     Assert.False(Ini_lecture_bool(reglages.Date_col_inv, 2))
+                     Cliquer(fenetre.Title)
+                     Assert.False(Ini_lecture_bool(reglages.Date_col_inv, 1))
                  End Sub)
     End Sub
 End Class
