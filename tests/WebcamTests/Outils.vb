@@ -91,12 +91,12 @@ Module Outils
         Return dossier
     End Function
 
-    ''' <summary>A frame of the given size, one colour, with an optional white block.</summary>
-    Public Function Image_test(ByVal taille As Size, ByVal bloc As Rectangle) As Bitmap
+    ''' <summary>A frame of the given size, one colour, with a block, white unless told otherwise.</summary>
+    Public Function Image_test(ByVal taille As Size, ByVal bloc As Rectangle, Optional ByVal couleur As Color? = Nothing) As Bitmap
         Dim image As New Bitmap(taille.Width, taille.Height)
-        Using g As Graphics = Graphics.FromImage(image)
+        Using g As Graphics = Graphics.FromImage(image), pinceau As New SolidBrush(If(couleur, Color.White))
             g.Clear(Color.FromArgb(60, 90, 60))
-            g.FillRectangle(Brushes.White, bloc)
+            g.FillRectangle(pinceau, bloc)
         End Using
         Return image
     End Function

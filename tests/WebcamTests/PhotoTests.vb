@@ -27,10 +27,7 @@ Public Class PhotoTests
     ''' <summary>Hands the window a still frame, then one where someone walks in.</summary>
     Private Shared Function Photo_prise(ByVal fenetre As Webcam, Optional ByVal bloc As Rectangle? = Nothing, Optional ByVal couleur As Color? = Nothing) As Boolean
         Dim avant As String = fenetre.Info_camera.Last_file_saved
-        Dim seconde As Bitmap = Image_test(New Size(320, 240), Vide)
-        Using g As Graphics = Graphics.FromImage(seconde), pinceau As New SolidBrush(If(couleur, Color.White))
-            g.FillRectangle(pinceau, If(bloc, Intrus))
-        End Using
+        Dim seconde As Bitmap = Image_test(New Size(320, 240), If(bloc, Intrus), couleur)
         fenetre.Init_detect_mvm()
         fenetre.NewCaptureReady(Image_test(New Size(320, 240), Vide))
         fenetre.NewCaptureReady(seconde)
