@@ -17,6 +17,8 @@ Module Outils
                                                 For Each propriete As Configuration.SettingsProperty In Appli.MySettings.Default.Properties
                                                     Appli.MySettings.Default(propriete.Name) = New Configuration.SettingsPropertyValue(propriete).PropertyValue
                                                 Next
+                                                ' What the program's start prepares (MyApplication_Startup: the Run key).
+                                                Lever(Appli.MyProject.Application, "OnStartup", New Microsoft.VisualBasic.ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({})))
                                                 pret.Set()
                                                 Application.Run()
                                             End Sub)
