@@ -210,10 +210,25 @@ Public Class Webcam
             photo = reduite
         End If
 
-        ' Names come back after 100 photos; each queue holds fewer than 100.
-        Num_photo = (Num_photo + 1) Mod 100
-        Dim fichier As String = Path.Combine(Repertoire_photos, "Cam" & n & "_" & Num_photo & ".jpg")
-        Using flux As New FileStream(fichier, FileMode.Create)
+        ' Names come back after 100 photos; each queue holds fewer than 100. A name whose file is
+        ' still held open elsewhere (a sent mail's attachment) is passed over; with none free, the
+        ' photo is dropped and the camera runs on.
+        Dim fichier As String = ""
+        Dim flux As FileStream = Nothing
+        For essai As Integer = 1 To 100
+            Num_photo = (Num_photo + 1) Mod 100
+            fichier = Path.Combine(Repertoire_photos, "Cam" & n & "_" & Num_photo & ".jpg")
+            Try
+                flux = New FileStream(fichier, FileMode.Create)
+                Exit For
+            Catch ex As IOException
+            End Try
+        Next
+        If flux Is Nothing Then
+            photo.Dispose()
+            Exit Sub
+        End If
+        Using flux
             photo.Save(flux, Imaging.ImageFormat.Jpeg)
         End Using
         Info_camera.Last_file_saved = fichier

@@ -204,4 +204,28 @@ Public Class PhotoTests
                      End Try
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Un_nom_tenu_ouvert_est_saute_et_sans_nom_libre_la_photo_est_laissee()
+        Executer(Sub()
+                     Demarrer()
+                     Dim fenetre As Webcam = Camera_de_test()
+                     Dim tenus As New List(Of FileStream)
+                     Try
+                         ' Every name of camera 5 held open, as a sent mail's attachment holds it.
+                         For i As Integer = 0 To 99
+                             Dim nom As String = Path.Combine(Repertoire_photos, "Cam5_" & i & ".jpg")
+                             File.AppendAllText(nom, "")
+                             tenus.Add(File.OpenRead(nom))
+                         Next
+                         Assert.False(Photo_prise(fenetre))
+                         tenus(42).Dispose()
+                         Assert.True(Photo_prise(fenetre))
+                         Assert.Equal(Path.Combine(Repertoire_photos, "Cam5_42.jpg"), fenetre.Info_camera.Last_file_saved)
+                     Finally
+                         tenus.ForEach(Sub(flux) flux.Dispose())
+                         fenetre.Dispose()
+                     End Try
+                 End Sub)
+    End Sub
 End Class
