@@ -85,7 +85,9 @@ Public Class vcs
             End If
         Next
 
-
+        ' Removed from the tray now: under Mono, a tray icon left to the finalizer ends the program
+        ' with an exception once the display is closed.
+        NotifyIcon1.Visible = False
         Application.Exit()
     End Sub
 
@@ -97,8 +99,13 @@ Public Class vcs
 
 
     Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
+        ' Under Mono, Show raises Resize while the window still reads Minimized, and vcs_Resize
+        ' would hide it again, leaving a window on screen with a dead menu: the restore runs
+        ' without that handler.
+        RemoveHandler Me.Resize, AddressOf vcs_Resize
         Me.Show()
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal
+        AddHandler Me.Resize, AddressOf vcs_Resize
 
     End Sub
 

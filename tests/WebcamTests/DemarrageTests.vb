@@ -77,11 +77,15 @@ Public Class DemarrageTests
         Executer(Sub()
                      Demarrer()
                      Dim principale As vcs = Appli.MyProject.Forms.vcs
-                     ' Minimising hides the window (seen under a window manager; Xvfb alone has none).
-                     principale.Hide()
+                     ' Minimising hides the window (under the window manager that tests/run starts).
+                     principale.WindowState = FormWindowState.Minimized
+                     Assert.True(Attendre(Function() Not principale.Visible, 3))
                      principale.GetType().GetMethod("NotifyIcon1_MouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
                          .Invoke(principale, New Object() {principale.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+                     ' Back, after the window manager's answers, with its menu shown.
+                     Attendre(Function() False, 1)
                      Assert.True(principale.Visible)
+                     Assert.True(principale.Program.Visible)
                      Assert.Equal(FormWindowState.Normal, principale.WindowState)
                  End Sub)
     End Sub
