@@ -211,15 +211,17 @@ Public Class Webcam
         End If
 
         ' Names come back after 100 photos; each queue holds fewer than 100. A name whose file is
-        ' still held open elsewhere (a sent mail's attachment) is passed over; with none free, the
-        ' photo is dropped and the camera runs on.
+        ' still held open elsewhere (a sent mail's attachment) is passed over, and left whole (Mono's
+        ' FileMode.Create empties it before it fails); with none free, the photo is dropped and the
+        ' camera runs on.
         Dim fichier As String = ""
         Dim flux As FileStream = Nothing
         For essai As Integer = 1 To 100
             Num_photo = (Num_photo + 1) Mod 100
             fichier = Path.Combine(Repertoire_photos, "Cam" & n & "_" & Num_photo & ".jpg")
             Try
-                flux = New FileStream(fichier, FileMode.Create)
+                flux = New FileStream(fichier, FileMode.OpenOrCreate)
+                flux.SetLength(0)
                 Exit For
             Catch ex As IOException
             End Try

@@ -215,10 +215,11 @@ Public Class PhotoTests
                          ' Every name of camera 5 held open, as a sent mail's attachment holds it.
                          For i As Integer = 0 To 99
                              Dim nom As String = Path.Combine(Repertoire_photos, "Cam5_" & i & ".jpg")
-                             File.AppendAllText(nom, "")
+                             File.WriteAllText(nom, "envoi")
                              tenus.Add(File.OpenRead(nom))
                          Next
                          Assert.False(Photo_prise(fenetre))
+                         Assert.True(tenus.All(Function(flux) flux.Length = 5))
                          tenus(42).Dispose()
                          Assert.True(Photo_prise(fenetre))
                          Assert.Equal(Path.Combine(Repertoire_photos, "Cam5_42.jpg"), fenetre.Info_camera.Last_file_saved)
