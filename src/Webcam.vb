@@ -224,6 +224,11 @@ Public Class Webcam
                 flux.SetLength(0)
                 Exit For
             Catch ex As IOException
+                ' A sent mail's attachments hold their files until the garbage collector ends them.
+                If essai = 1 Then
+                    GC.Collect()
+                    GC.WaitForPendingFinalizers()
+                End If
             End Try
         Next
         If flux Is Nothing Then
