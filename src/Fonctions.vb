@@ -102,6 +102,9 @@ Module Fonctions
                                                              CInt(Yc), CInt(Xc + 19 * Math.Sin(xp)), _
                                                              CInt(Yc - 19 * Math.Cos(xp)))
         Next i1
+        Graph_As_Draw.Dispose()
+        Titre_Forecolor.Dispose()
+        Titre_Backcolor.Dispose()
     End Sub
 
     Public Function Lecture_init(ByVal form_name, ByVal champ)

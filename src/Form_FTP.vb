@@ -7,9 +7,9 @@ Public Class Form_FTP
         My.Settings.FTP_user = T_user.Text
         My.Settings.FTP_password = T_password.Text
         My.Settings.FTP_directory = T_directory.Text
-        ' Non-numeric or empty text throws here, after four settings are changed in memory but
-        ' before Save.
-        My.Settings.FTP_maxi = CInt(T_maxi.Text)
+        ' An entry that is not a whole number above 0 leaves the stored maximum as it was.
+        Dim maxi As Integer
+        If Integer.TryParse(T_maxi.Text, maxi) And maxi > 0 Then My.Settings.FTP_maxi = maxi
         Dim sortie As String
         If CheckBox1.Checked Then
             sortie = "Y"
@@ -57,10 +57,6 @@ Public Class Form_FTP
 
     End Sub
 
-    ''' <summary>
-    ''' Runs on every activation, so FTP_on is reset to the saved value whenever the dialog regains
-    ''' focus.
-    ''' </summary>
     Private Sub Form_FTP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.Text = CStr(Lecture_init("FTP", "Form_FTP"))
         Me.G_FTP_para.Text = CStr(Lecture_init("FTP", "G_FTP_para"))
@@ -76,14 +72,15 @@ Public Class Form_FTP
         Me.OK.Text = CStr(Lecture_init("Click", "OK"))
         Me.Cancel.Text = CStr(Lecture_init("Click", "Cancel"))
 
+    End Sub
+    Private Sub Form_parametre_FTP_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+
+        ' Filled once a showing, not at each activation, so FTP_on not yet saved stays while the
+        ' user visits another window.
         Me.FTP_on.Checked = My.Settings.FTP_on
         ' Set directly because assigning an unchanged Checked value raises no CheckedChanged.
         Me.G_FTP_para.Enabled = Me.FTP_on.Checked
         Me.FTP_send.Enabled = Me.FTP_on.Checked
-
-    End Sub
-    Private Sub Form_parametre_FTP_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-
         Me.L_test_ftp.Text = ""
         Me.T_serveur.Text = My.Settings.FTP_serveur
         Me.T_user.Text = My.Settings.FTP_user

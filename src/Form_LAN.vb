@@ -3,9 +3,11 @@ Public Class Form_LAN
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         Dim valeur As String
+        Dim maxi As Integer
 
         DialogResult = System.Windows.Forms.DialogResult.OK
-        My.Settings.LAN_maxi = T_maxi.Text
+        ' An entry that is not a whole number above 0 leaves the stored maximum as it was.
+        If Integer.TryParse(T_maxi.Text, maxi) And maxi > 0 Then My.Settings.LAN_maxi = maxi
 
         ' LAN_sortie holds one Y or N per box, in box order; boxes 1 and 3 checked give "YNY".
         If CheckBox1.Checked Then valeur = "Y" Else valeur = "N"
@@ -32,6 +34,11 @@ Public Class Form_LAN
         OK.Text = Lecture_init("Click", "OK")
         Cancel.Text = Lecture_init("Click", "Cancel")
 
+    End Sub
+
+    Private Sub Form_LAN_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Filled once a showing, not at each activation, so a change not yet saved stays while
+        ' the user visits another window.
         LAN_on.Checked = (My.Settings.LAN_on)
         ' Set here too because CheckedChanged fires only when the value changes.
         G_LAN_para.Enabled = LAN_on.Checked
@@ -39,9 +46,6 @@ Public Class Form_LAN
 
         Thetextbox.Text = My.Settings.LAN_directory
 
-    End Sub
-
-    Private Sub Form_LAN_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         T_maxi.Text = My.Settings.LAN_maxi.ToString
         ' Reads characters 0 to 2, so LAN_sortie must hold at least three characters or Substring
         ' throws.

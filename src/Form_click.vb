@@ -126,6 +126,9 @@ Public Class Form_click
 
         Dim g2 As Graphics = Graphics.FromImage(Bmp)
         g2.DrawImage(Bmp_jpg, 0, 0, 160, 120)
+        ' Released at once, so the snapshot's file is free again for the camera's next photos.
+        g2.Dispose()
+        Bmp_jpg.Dispose()
         Me.Picture_masque.Image = Bmp
     End Sub
 
@@ -157,11 +160,11 @@ Public Class Form_click
             Ini_ecriture_integer(TrackBar1.Value, My.Settings.Mvm_sensibilite, Num_Objet_cam)
             ' Tempo_demarrage is one setting for all cameras and is kept in milliseconds. Example:
             ' "5" is stored as 5000, and the three-digit mask caps it at 999000.
-            My.Settings.Tempo_demarrage = 1000 * CInt(Tempo_demar.Text)
+            My.Settings.Tempo_demarrage = 1000 * CInt(Val(Tempo_demar.Text))
         End If
 
-        ' Stored without a camera number, so it applies to every camera.
-        My.Settings.Tempo_inactivite = Tempo_inactivite.Text
+        ' Stored without a camera number, so it applies to every camera. An empty field gives 0.
+        My.Settings.Tempo_inactivite = CInt(Val(Tempo_inactivite.Text))
         Ini_ecriture_bool(PC_inactif.Checked, My.Settings.Tempo_si_inactif_, Num_Objet_cam)
 
         Ini_ecriture_bool(Check_periodique.Checked, My.Settings.Hr_chck_period, Num_Objet_cam)
@@ -170,7 +173,7 @@ Public Class Form_click
 
             Ini_ecriture_string(H_debut.Text, My.Settings.Hr_debut_, Num_Objet_cam)
             Ini_ecriture_string(H_fin.Text, My.Settings.Hr_fin_, Num_Objet_cam)
-            m = CInt(H_periode.Text)
+            m = CInt(Val(H_periode.Text))
             ' The period never goes below Hr_periode_min. If that were 10, an entry of 3 would be
             ' saved as 10.
             If m < My.Settings.Hr_periode_min Then m = My.Settings.Hr_periode_min
@@ -226,7 +229,9 @@ Public Class Form_click
     Private Sub B_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_clear.Click
         Dim i, j As Integer
 
-        ' Reloading the snapshot removes the grey overlay before every cell is set back to True.
+        ' Reloading the snapshot, or a blank picture when there is none, removes the grey overlay
+        ' before every cell is set back to True.
+        Me.Picture_masque.Image = Nothing
         Charge_photo()
         For i = 0 To 39
             For j = 0 To 29

@@ -5,8 +5,9 @@ Class Form_mail
         My.Settings.MAIL_subject = T_subject.Text
         My.Settings.MAIL_from = T_from.Text
         My.Settings.MAIL_SMTP = T_SMTP.Text
-        ' The mask allows at most five digits, so the value stays within Integer range.
-        My.Settings.MAIL_tempo = CInt(T_tempo.Text)
+        ' The mask allows at most five digits, so the value stays within Integer range; an empty
+        ' field gives 0.
+        My.Settings.MAIL_tempo = CInt(Val(T_tempo.Text))
         My.Settings.MAIL_To_1 = To_1.Text
         My.Settings.MAIL_To_2 = To_2.Text
         My.Settings.MAIL_To_3 = To_3.Text
@@ -29,10 +30,12 @@ Class Form_mail
 
 
     ''' <summary>
-    ''' Runs each time the form gains focus, not only on first show, so the fields are refilled from
-    ''' saved settings on every activation.
+    ''' Runs each time the form is shown, not at each activation, so the fields are refilled from
+    ''' saved settings on every showing and edits not yet saved stay while the user visits another
+    ''' window.
     ''' </summary>
-    Private Sub Form_mail_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_mail_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Visible Then Exit Sub
         Subject.Text = CStr(Lecture_init("Mail", "Subject"))
         From_mail.Text = CStr(Lecture_init("Mail", "From"))
         SMTP.Text = CStr(Lecture_init("Mail", "SMTP"))
@@ -64,7 +67,7 @@ Class Form_mail
     End Sub
 
     ''' <summary>
-    ''' Nothing is saved; edits are discarded when the next activation reloads the settings.
+    ''' Nothing is saved; edits are discarded when the next showing reloads the settings.
     ''' </summary>
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
         Me.Hide()

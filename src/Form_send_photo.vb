@@ -69,7 +69,6 @@ Public Class Form_send_photo
             If Sortie(2) = "Y"c Then
                 i = Hour(Now)
                 If i <> FTP_last_heure(Ftp_num_cam(Ftp_index_a_ete_envoye)) Then
-                    FTP_last_heure(Ftp_num_cam(Ftp_index_a_ete_envoye)) = i
                     ' Adding 100 and dropping the first digit gives a two-digit hour. For example,
                     ' 7 becomes 107, then "07".
                     i += 100
@@ -78,6 +77,8 @@ Public Class Form_send_photo
                     resA = chargeFTP.Upload(source, "/" + destination_temp)
                     resB = chargeFTP.FtpRename("/" + destination_temp, "/" + destination_definitif)
                     resp3 = (resp3 And resA And resB)
+                    ' The hour counts as done only once its copy is on the server, so a retry sends it.
+                    If resA And resB Then FTP_last_heure(Ftp_num_cam(Ftp_index_a_ete_envoye)) = i - 100
                 End If
 
             End If
@@ -133,13 +134,13 @@ Public Class Form_send_photo
                 ' Queues are rings of 100 slots, so the +100 keeps the gap positive after a wrap.
                 ' For example, queued 3 and sent 98 gives 5, so the bar is 20 px high. The bar
                 ' grows upward from y = 455; a backlog of 10 gives height 40 and top 415.
-                i = (4 * CShort(Ftp_index_a_envoyer - Ftp_index_a_ete_envoye + 100)) Mod 100
+                i = 4 * (CShort(Ftp_index_a_envoyer - Ftp_index_a_ete_envoye + 100) Mod 100)
                 PictureBox1.Top = 455 - i
                 PictureBox1.Height = i
-                i = (4 * CShort(Mail_index_a_envoyer - Mail_index_a_ete_envoye + 100)) Mod 100
+                i = 4 * (CShort(Mail_index_a_envoyer - Mail_index_a_ete_envoye + 100) Mod 100)
                 PictureBox2.Top = 455 - i
                 PictureBox2.Height = i
-                i = (4 * CShort(Lan_index_a_envoyer - Lan_index_a_ete_envoye + 100)) Mod 100
+                i = 4 * (CShort(Lan_index_a_envoyer - Lan_index_a_ete_envoye + 100) Mod 100)
                 PictureBox3.Top = 455 - i
                 PictureBox3.Height = i
             End If
@@ -336,11 +337,14 @@ Public Class Form_send_photo
             msgmail.Body = My.Settings.Nom_utilisateur + " - " + "Webcamfirst Mail with " + i.ToString + " picture(s)"
             If ok_mail_user_to = True Then client.Send(msgmail)
             msgmail.To.Clear()
+            ' Disposing the attachments closes their files, so the photos are free again.
+            msgmail.Attachments.Dispose()
             msgmail.Attachments.Clear()
 
             resp_Mail = True
         Catch ex As Exception
             msgmail.To.Clear()
+            msgmail.Attachments.Dispose()
             msgmail.Attachments.Clear()
         End Try
     End Sub
@@ -373,7 +377,8 @@ Public Class Form_send_photo
 
     Private Sub Timer_LAN_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_LAN.Tick
         Try
-            If Lan_index_a_envoyer <> Lan_index_a_ete_envoye And Compte_tick_LAN > 1 And My.Settings.LAN_on Then
+            ' A copy still running past the wait is left to end before the next one starts.
+            If Lan_index_a_envoyer <> Lan_index_a_ete_envoye And Compte_tick_LAN > 1 And My.Settings.LAN_on And Not BackgroundWorker_LAN.IsBusy Then
                 If My.Settings.LAN_directory <> "" Then
                     ' -40 blocks a new start while the copy runs. At 1.53 s per tick, the -20 set
                     ' after a failure waits about 22 ticks, roughly 34 s.
@@ -415,10 +420,11 @@ Public Class Form_send_photo
                 If LAN_sortie(2) = "Y"c Then
                     i = Hour(Now)
                     If i <> LAN_last_heure(Lan_num_cam(LAN_index_a_ete_envoye2)) Then
-                        LAN_last_heure(Lan_num_cam(LAN_index_a_ete_envoye2)) = i
                         i += 100
                         SFich = Lan_fichier_destination(LAN_index_a_ete_envoye2) + "\" + "Photo_lan_h" + i.ToString.Substring(1) + ".jpg"
                         File.Copy(source, SFich, True)
+                        ' The hour counts as done only once its copy is made, so a retry makes it.
+                        LAN_last_heure(Lan_num_cam(LAN_index_a_ete_envoye2)) = i - 100
                     End If
                 End If
                 LAN_index_a_ete_envoye2 = (LAN_index_a_ete_envoye2 + 1) Mod 100

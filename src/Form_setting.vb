@@ -12,10 +12,12 @@ Public Class Form_setting
     Dim T800 As New Size(800, 600)
     Dim T1024 As New Size(1024, 780)
     ''' <summary>
-    ''' Runs on every activation, not once. A setting string that matches none of the options leaves
-    ''' the radio buttons as they were.
+    ''' Runs each time the dialog is shown, not at each activation, so edits not yet saved stay while
+    ''' the user visits another window. A setting string that matches none of the options leaves the
+    ''' radio buttons as they were.
     ''' </summary>
-    Private Sub Form_identite_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_identite_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Visible Then Exit Sub
         TextBox_utilisateur.Text = My.Settings.Nom_utilisateur
 
         If My.Settings.Cam_visualisation = "Tous" Then
@@ -91,8 +93,8 @@ Public Class Form_setting
         'ce programme enregistre les données 
         Dim apath As String
         My.Settings.Nom_utilisateur = TextBox_utilisateur.Text
-        ' The dialog is hidden, not closed, and reused. Activated reloads every field from
-        ' My.Settings on each showing, so Cancel simply drops edits.
+        ' The dialog is hidden, not closed, and reused. Each showing reloads every field from
+        ' My.Settings, so Cancel simply drops edits.
         Hide()
         If Tous.Checked Then
             My.Settings.Cam_visualisation = "Tous"
@@ -161,6 +163,7 @@ Public Class Form_setting
             ' With False, no exception is raised when the value is absent.
             key.DeleteValue(My.Application.Info.AssemblyName, False)
         End If
+        key.Close()
 
         My.Settings.Prog_start_windows = Start_on.Checked
         My.Settings.Save()

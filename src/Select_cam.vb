@@ -66,21 +66,10 @@ Public Class Select_cam
 
         Camera_libre = True
 
-        ' The running capture is stopped and disposed before another is built; its errors are
-        ' ignored and Camera_on is cleared either way.
-        If objcam.Info_camera.Camera_on Then
-            Try
-                objcam.Info_camera.CaptureInfo.Stop()
-                objcam.Info_camera.CaptureInfo.Dispose()
-            Catch ex As Exception
-            End Try
-            objcam.Info_camera.Camera_on = False
-        End If
-
         Index = objcam.Info_camera.Numero_Objet_cam
 
         ' Another open camera window holds this device if its stored selection equals
-        ' camera_index; then nothing is opened and the controls are left as they were.
+        ' camera_index; then nothing is opened and the window keeps its camera and controls.
         For Camera_compare As Integer = 1 To 9
             If Objet_cam_exist(Camera_compare) And Camera_compare <> Index Then
                 driver_index = Ini_lecture_integer(My.Settings.Cam_select, Camera_compare)
@@ -89,6 +78,17 @@ Public Class Select_cam
         Next
 
         If Camera_libre Then
+            ' The running capture is stopped and disposed before another is built; its errors are
+            ' ignored and Camera_on is cleared either way.
+            If objcam.Info_camera.Camera_on Then
+                Try
+                    objcam.Info_camera.CaptureInfo.Stop()
+                    objcam.Info_camera.CaptureInfo.Dispose()
+                Catch ex As Exception
+                End Try
+                objcam.Info_camera.Camera_on = False
+            End If
+
             Try
                 objcam.Info_camera.Camera = Dispositivos_video.VideoInputDevices(camera_index)
                 objcam.Info_camera.CaptureInfo = New Capture(objcam.Info_camera.Camera, Flitre_a_utiliser)
@@ -121,6 +121,13 @@ Public Class Select_cam
                 objcam.Settings.Enabled = True
                 objcam.Title.Enabled = True
             Catch ex As Exception
+                ' The camera stays off: the capture built above is released, and the log tells why.
+                Try
+                    objcam.Info_camera.CaptureInfo.Stop()
+                    objcam.Info_camera.CaptureInfo.Dispose()
+                Catch
+                End Try
+                Article_("*** Error on camera " & Index.ToString & " : " & ex.Message)
             End Try
         End If
     End Sub

@@ -211,9 +211,9 @@ Public Class Webcam
         End If
 
         ' Names come back after 100 photos; each queue holds fewer than 100. A name whose file is
-        ' still held open elsewhere (a sent mail's attachment) is passed over, and left whole (Mono's
-        ' FileMode.Create empties it before it fails); with none free, the photo is dropped and the
-        ' camera runs on.
+        ' still held open elsewhere (a mail being sent attaches it) is passed over, and left whole
+        ' (Mono's FileMode.Create empties it before it fails); with none free, the photo is dropped
+        ' and the camera runs on.
         Dim fichier As String = ""
         Dim flux As FileStream = Nothing
         For essai As Integer = 1 To 100
@@ -224,11 +224,6 @@ Public Class Webcam
                 flux.SetLength(0)
                 Exit For
             Catch ex As IOException
-                ' A sent mail's attachments hold their files until the garbage collector ends them.
-                If essai = 1 Then
-                    GC.Collect()
-                    GC.WaitForPendingFinalizers()
-                End If
             End Try
         Next
         If flux Is Nothing Then

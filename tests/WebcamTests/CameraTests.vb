@@ -24,6 +24,17 @@ Public Class CameraTests
                      Assert.True(fenetre.Starter.Enabled And fenetre.Title.Enabled)
                      ' The device's frames reach the live picture.
                      Assert.True(Attendre(Function() fenetre.PictureBox_cam.Image IsNot Nothing, 3))
+                     ' A device that gives no picture: the camera is off and the log says why.
+                     Dim image As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cameras", "Still scene", "frame1.png")
+                     File.Move(image, image & ".hors")
+                     Try
+                         choix.choix_camera(fenetre, 1, True)
+                     Finally
+                         File.Move(image & ".hors", image)
+                     End Try
+                     Assert.False(fenetre.Info_camera.Camera_on)
+                     Assert.Contains("*** Error on camera 1 : ", journal_contenu)
+                     choix.choix_camera(fenetre, 0, True)
                      Cliquer(choix.Cancel)
                  End Sub)
     End Sub
@@ -52,17 +63,28 @@ Public Class CameraTests
                          fenetre.Info_camera.CaptureInfo.Dispose()
                          fenetre.Dispose()
                      End Try
-                     ' A device that another window holds is not opened twice.
+                     ' A device that another window holds is not opened twice: a window without a
+                     ' camera stays without, and one whose camera runs keeps it.
                      Dim seconde As New Webcam
+                     Dim choix As Select_cam = Appli.MyProject.Forms.Select_cam
                      seconde.Info_camera.Numero_Objet_cam = 5
+                     Ini_ecriture_integer(320, reglages.Cam_resol_x, 5)
+                     Ini_ecriture_integer(240, reglages.Cam_resol_y, 5)
                      Ini_ecriture_integer(1, reglages.Cam_select, 2)
                      Objet_cam_exist(2) = True
                      Try
-                         Appli.MyProject.Forms.Select_cam.choix_camera(seconde, 1, True)
+                         choix.choix_camera(seconde, 1, True)
                          Assert.False(seconde.Info_camera.Camera_on)
+                         Ini_ecriture_integer(0, reglages.Cam_select, 2)
+                         choix.choix_camera(seconde, 1, True)
+                         choix.choix_camera(seconde, 0, True)
+                         Assert.True(seconde.Info_camera.Camera_on)
+                         Assert.Equal("Still scene", seconde.Info_camera.Camera.Name)
                      Finally
                          Objet_cam_exist(2) = False
                          Ini_ecriture_integer(-1, reglages.Cam_select, 2)
+                         Ini_ecriture_integer(-1, reglages.Cam_select, 5)
+                         seconde.Info_camera.CaptureInfo?.Dispose()
                          seconde.Dispose()
                      End Try
                  End Sub)
@@ -130,6 +152,12 @@ Public Class CameraTests
                      declencheur.Out_FTP.Checked = False
                      Cliquer(declencheur.Cancel)
                      Assert.True(Ini_lecture_bool(reglages.Out_FTP, 1))
+                     ' An empty start delay is no delay.
+                     Cliquer(fenetre.Starter)
+                     Activer(declencheur)
+                     declencheur.Tempo_demar.Text = ""
+                     Cliquer(declencheur.OK)
+                     Assert.Equal(0, reglages.Tempo_demarrage)
                      reglages.Mvm_detect = Nothing
                      reglages.Out_FTP = Nothing
                      ' Title swaps the colours of this camera's title.

@@ -205,10 +205,6 @@ Public Class PhotoTests
                  End Sub)
     End Sub
 
-    Private Shared Sub Oublier_ouvert(ByVal nom As String)
-        File.OpenRead(nom)
-    End Sub
-
     <Fact>
     Public Sub Un_nom_tenu_ouvert_est_saute_et_sans_nom_libre_la_photo_est_laissee()
         Executer(Sub()
@@ -227,12 +223,6 @@ Public Class PhotoTests
                          tenus(42).Dispose()
                          Assert.True(Photo_prise(fenetre))
                          Assert.Equal(Path.Combine(Repertoire_photos, "Cam5_42.jpg"), fenetre.Info_camera.Last_file_saved)
-                         ' Held by streams nothing refers to any more, as a sent mail leaves them.
-                         tenus.ForEach(Sub(flux) flux.Dispose())
-                         For i As Integer = 0 To 99
-                             Oublier_ouvert(Path.Combine(Repertoire_photos, "Cam5_" & i & ".jpg"))
-                         Next
-                         Assert.True(Photo_prise(fenetre))
                      Finally
                          tenus.ForEach(Sub(flux) flux.Dispose())
                          fenetre.Dispose()

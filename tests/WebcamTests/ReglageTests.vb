@@ -10,13 +10,13 @@ Public Class ReglageTests
                      Dim tailles() As Size = {New Size(320, 240), New Size(480, 360), New Size(640, 480), New Size(800, 600), New Size(1024, 780)}
                      reglages.Cam_visualisation = "Video"
                      For i As Integer = 4 To 0 Step -1
-                         Activer(dialogue)
+                         dialogue.Show()
                          boutons(i).Checked = True
                          Cliquer(dialogue.OK)
                          Assert.Equal(tailles(i), reglages.Cam_ecran)
                          Assert.Equal(tailles(i), Objet_cam(1).PictureBox_cam.Size)
                          boutons((i + 1) Mod 5).Checked = True
-                         Activer(dialogue)
+                         dialogue.Show()
                          Assert.True(boutons(i).Checked)
                      Next
                      reglages.Cam_visualisation = "Tous"
@@ -30,7 +30,7 @@ Public Class ReglageTests
                      Demarrer()
                      Dim reglages = Appli.MySettings.Default
                      Dim dialogue As Form_setting = Appli.MyProject.Forms.Form_setting
-                     Activer(dialogue)
+                     dialogue.Show()
                      dialogue.TextBox_utilisateur.Text = "Alice"
                      dialogue.ComboBox1.SelectedIndex = 1
                      dialogue.PhotosControles.Checked = True
@@ -47,7 +47,7 @@ Public Class ReglageTests
                      Assert.Equal("PhotosControles", reglages.Cam_visualisation)
                      Assert.Equal("Libre", reglages.Cam_disposition)
                      ' Back to one camera: the second window closes and its slot is freed.
-                     Activer(dialogue)
+                     dialogue.Show()
                      dialogue.ComboBox1.SelectedIndex = 0
                      dialogue.Tous.Checked = True
                      dialogue.Col1.Checked = True
@@ -63,13 +63,13 @@ Public Class ReglageTests
                      Demarrer()
                      Dim dialogue As Form_setting = Appli.MyProject.Forms.Form_setting
                      Dim nom As String = Appli.MyProject.Application.Info.AssemblyName
-                     Activer(dialogue)
+                     dialogue.Show()
                      dialogue.Start_on.Checked = True
                      Cliquer(dialogue.OK)
                      Using cle = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                          Assert.EndsWith(nom & ".exe", CStr(cle.GetValue(nom)))
                      End Using
-                     Activer(dialogue)
+                     dialogue.Show()
                      dialogue.Start_on.Checked = False
                      Cliquer(dialogue.OK)
                      Using cle = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")

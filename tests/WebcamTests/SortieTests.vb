@@ -82,7 +82,15 @@ Public Class SortieTests
                          reglage.T_password.Text = "wrong"
                          Cliquer(reglage.Test_ftp)
                          Assert.Equal("Error on FTP connection ", reglage.L_test_ftp.Text)
+                         ' OK with a maximum that is not a number saves the rest and keeps the stored maximum.
+                         reglage.FTP_on.Checked = True
+                         reglage.T_maxi.Text = "abc"
+                         Cliquer(reglage.OK)
+                         Assert.True(Appli.MySettings.Default.FTP_on)
+                         Assert.Equal("photos", Appli.MySettings.Default.FTP_directory)
+                         Assert.Equal(100, Appli.MySettings.Default.FTP_maxi)
                      Finally
+                         Appli.MySettings.Default.FTP_on = False
                          serveur.Kill()
                      End Try
                  End Sub)
@@ -120,6 +128,14 @@ Public Class SortieTests
                          Lan_index_a_envoyer = (Lan_index_a_envoyer + 1) Mod 100
                          Assert.True(Attendre(Function() journal_contenu.Contains("LAN aborted - Retry"), 20))
                          Assert.Equal(envoye, Lan_index_a_ete_envoye)
+                         ' The LAN dialog keeps a change not yet saved when the user comes back to it.
+                         Dim reglage As Form_LAN = Appli.MyProject.Forms.Form_LAN
+                         reglage.Show()
+                         Assert.True(Attendre(Function() reglage.Thetextbox.Text = racine, 5))
+                         reglage.LAN_on.Checked = False
+                         Activer(reglage)
+                         Assert.False(reglage.LAN_on.Checked)
+                         Cliquer(reglage.Cancel)
                      Finally
                          reglages.LAN_on = False
                          Lan_index_a_ete_envoye = Lan_index_a_envoyer
@@ -142,7 +158,15 @@ Public Class SortieTests
                          reglages.MAIL_To_1 = "notice@localhost"
                          reglages.MAIL_To_2 = "photos@localhost"
                          Ini_ecriture_bool(True, reglages.MAIL_Picture, 2)
-                         reglages.MAIL_on = True
+                         ' OK with the interval left empty saves the settings with an interval of 0.
+                         Dim reglage As Form_mail = Appli.MyProject.Forms.Form_mail
+                         reglage.Show()
+                         reglage.MAIL_On.Checked = True
+                         reglage.T_tempo.Text = ""
+                         Cliquer(reglage.OK)
+                         Assert.Equal(0, reglages.MAIL_tempo)
+                         Assert.True(reglages.MAIL_on)
+                         Assert.Equal("photos@localhost", reglages.MAIL_To_2)
                          envoi.Timer_MAIL.Interval = 200
                          Mail_index_a_ete_envoye = Mail_index_a_envoyer
                          For i As Integer = 1 To 2
@@ -160,6 +184,8 @@ Public Class SortieTests
                          Assert.Equal(0, Text.RegularExpressions.Regex.Matches(avis, piece, Text.RegularExpressions.RegexOptions.IgnoreCase).Count)
                          Assert.Contains("2 picture(s) captured", avis)
                          Assert.Equal(2, Text.RegularExpressions.Regex.Matches(photos, piece, Text.RegularExpressions.RegexOptions.IgnoreCase).Count)
+                         ' The sent photo's file is free again.
+                         File.Open(Path.Combine(Repertoire_photos, "sortie_test.jpg"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
                      Finally
                          reglages.MAIL_on = False
                          envoi.Timer_MAIL.Interval = intervalle
