@@ -25,7 +25,7 @@ Public Class CameraTests
                      ' The device's frames reach the live picture.
                      Assert.True(Attendre(Function() fenetre.PictureBox_cam.Image IsNot Nothing, 3))
                      ' A device that gives no picture: the camera is off and the log says why.
-                     Dim image As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cameras", "Still scene", "frame1.png")
+                     Dim image As String = Path.Combine(Directory.GetCurrentDirectory(), "cameras", "Still scene", "frame1.png")
                      File.Move(image, image & ".hors")
                      Try
                          choix.choix_camera(fenetre, 1, True)
