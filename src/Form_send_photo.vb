@@ -247,7 +247,8 @@ Public Class Form_send_photo
         If Mail_index_a_envoyer = Mail_index_a_ete_envoye And Compte_tick_MAIL > -6 Then
             Compte_tick_MAIL = -6
         End If
-        If (Mail_index_a_envoyer <> Mail_index_a_ete_envoye) And Compte_tick_MAIL > 1 And My.Settings.MAIL_on Then
+        ' A send still running past the hold is left to end before the next one starts.
+        If (Mail_index_a_envoyer <> Mail_index_a_ete_envoye) And Compte_tick_MAIL > 1 And My.Settings.MAIL_on And Not BackgroundWorker_MAIL.IsBusy Then
             If My.Settings.MAIL_from <> "" And My.Settings.MAIL_SMTP <> "" Then
                 ' These are snapshots of the queue ends. Photos added while the mail is being sent
                 ' stay queued for the next run. The snapshot is committed only on success.
