@@ -10,7 +10,7 @@ Public Class Form_send_photo
         http.SendFile()
     End Sub
 #End Region
-    Dim resp3 As Boolean
+    Dim resp_FTP As Boolean
 #Region "Envoi FTP"
     Private Sub BackgroundWorker_FTP_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackgroundWorker_FTP.Disposed
 
@@ -24,12 +24,12 @@ Public Class Form_send_photo
         ' upload.
         chargeFTP = New FTPclient(My.Settings.FTP_serveur, My.Settings.FTP_user, My.Settings.FTP_password)
 
-        resp3 = False
+        resp_FTP = False
 
         Try
             ' Success is assumed at this point, so a run with no output flags set still counts as
             ' sent. Any exception sets it back to False.
-            resp3 = True
+            resp_FTP = True
             Dim i As Integer
             Dim resA, resB As Boolean
             source = Ftp_fichier_source(Ftp_index_a_ete_envoye)
@@ -43,7 +43,7 @@ Public Class Form_send_photo
                 ' changes once the whole file is on the server.
                 resA = chargeFTP.Upload(source, "/" + destination_temp)
                 resB = chargeFTP.FtpRename("/" + destination_temp, "/" + destination_definitif)
-                resp3 = resA And resB
+                resp_FTP = resA And resB
             End If
 
             If Sortie(1) = "Y"c Then
@@ -63,7 +63,7 @@ Public Class Form_send_photo
                 fichier_last_photo_index.Close()
                 destination_temp = Ftp_fichier_destination(Ftp_index_a_ete_envoye) + "/last_photo_index.js"
                 resC = chargeFTP.Upload(total_PATH, "/" + destination_temp)
-                resp3 = resp3 And resA And resB And resC
+                resp_FTP = resp_FTP And resA And resB And resC
             End If
 
             If Sortie(2) = "Y"c Then
@@ -76,7 +76,7 @@ Public Class Form_send_photo
                     destination_definitif = Ftp_fichier_destination(Ftp_index_a_ete_envoye) + "/Photo_h" + i.ToString.Substring(1) + ".jpg"
                     resA = chargeFTP.Upload(source, "/" + destination_temp)
                     resB = chargeFTP.FtpRename("/" + destination_temp, "/" + destination_definitif)
-                    resp3 = (resp3 And resA And resB)
+                    resp_FTP = (resp_FTP And resA And resB)
                     ' The hour counts as done only once its copy is on the server, so a retry sends it.
                     If resA And resB Then FTP_last_heure(Ftp_num_cam(Ftp_index_a_ete_envoye)) = i - 100
                 End If
@@ -84,7 +84,7 @@ Public Class Form_send_photo
             End If
 
         Catch ex As Exception
-            resp3 = False
+            resp_FTP = False
         End Try
     End Sub
 #End Region
@@ -92,8 +92,8 @@ Public Class Form_send_photo
         Me.Visible = True
         ' Captions are reloaded on every activation from the language file.
         Text = Lecture_init("Log", "Form_log")
-        Bouton0n = Lecture_init("Log", "Log_on")
-        Bouton0ff = Lecture_init("Log", "Log_off")
+        Bouton_on = Lecture_init("Log", "Log_on")
+        Bouton_off = Lecture_init("Log", "Log_off")
         Close_.Text = Lecture_init("Log", "Close")
     End Sub
     Private Sub Form_envoi_photo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -172,7 +172,7 @@ Public Class Form_send_photo
 
 
     Private Sub BackgroundWorker_FTP_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_FTP.RunWorkerCompleted
-        If resp3 = True Then
+        If resp_FTP = True Then
             Article_("FTP OK Webcam : " + Ftp_num_cam(Ftp_index_a_ete_envoye).ToString)
             If Sortie(1) = "Y"c Then
                 ' The number wraps at FTP_maxi. For example, with a maximum of 50, 49 becomes 0.
@@ -189,16 +189,16 @@ Public Class Form_send_photo
     End Sub
 #End Region
 
-    Dim Bouton0n As String
-    Dim Bouton0ff As String
+    Dim Bouton_on As String
+    Dim Bouton_off As String
 
     Private Sub B_activation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_activation.Click
         If journal_on = True Then
             journal_on = False
-            B_activation.Text = Bouton0n
+            B_activation.Text = Bouton_on
         Else
             journal_on = True
-            B_activation.Text = Bouton0ff
+            B_activation.Text = Bouton_off
         End If
     End Sub
 
