@@ -27,19 +27,19 @@ Public Class Select_cam
     ''' stored value each time.
     ''' </summary>
     Private Sub Select_cam_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Dim Longueur_driver As Integer
+        Dim Index_driver As Integer
         Dim Index As Short
         Dim A_filtre As Filter
         Dim Taille As Drawing.Size
 
         La_webcam_choisi = Webcam_form_focus
-        Longueur_driver = Ini_lecture_integer(My.Settings.Cam_select, La_webcam_choisi.Info_camera.Numero_Objet_cam)
+        Index_driver = Ini_lecture_integer(My.Settings.Cam_select, La_webcam_choisi.Info_camera.Numero_Objet_cam)
 
         ComboBox1.Items.Clear()
 
         ' Clamp a stored index beyond the device list, e.g. stored 3 with 2 devices gives 1.
-        If Longueur_driver >= Dispositivos_video.VideoInputDevices.Count Then
-            Longueur_driver = Dispositivos_video.VideoInputDevices.Count - 1
+        If Index_driver >= Dispositivos_video.VideoInputDevices.Count Then
+            Index_driver = Dispositivos_video.VideoInputDevices.Count - 1
         End If
 
         For Index = 0 To CShort(Dispositivos_video.VideoInputDevices.Count - 1)
@@ -47,7 +47,7 @@ Public Class Select_cam
             ComboBox1.Items.Add(A_filtre.Name)
         Next
 
-        ComboBox1.SelectedIndex = Longueur_driver
+        ComboBox1.SelectedIndex = Index_driver
         OK.Text = Lecture_init("Click", "OK")
         Cancel.Text = Lecture_init("Click", "Cancel")
         Text = Lecture_init("Select_cam", "Select_cam_")
@@ -60,8 +60,8 @@ Public Class Select_cam
     Public Sub choix_camera(ByVal objcam As Webcam, ByVal camera_index As Integer, ByVal Premier_depart As Boolean)
         Dim Index As Integer
         Dim driver_index As Integer
-        Dim Flitre_a_utiliser As Filter
-        Dim Taille_captue As Size
+        Dim Filtre_audio As Filter
+        Dim Taille_capturee As Size
         Dim Camera_libre As Boolean
 
         Camera_libre = True
@@ -91,7 +91,7 @@ Public Class Select_cam
 
             Try
                 objcam.Info_camera.Camera = Dispositivos_video.VideoInputDevices(camera_index)
-                objcam.Info_camera.CaptureInfo = New Capture(objcam.Info_camera.Camera, Flitre_a_utiliser)
+                objcam.Info_camera.CaptureInfo = New Capture(objcam.Info_camera.Camera, Filtre_audio)
                 objcam.Info_camera.CaptureInfo.PreviewWindow = objcam.PictureBox_cam
                 objcam.Info_camera.CaptureInfo.VideoCompressor = Dispositivos_video_compressor.VideoCompressors(1)
                 ' At first start the stored resolution is applied, and the property page is shown
@@ -107,11 +107,11 @@ Public Class Select_cam
                 End If
                 ' FrameSize is read back after the page or assignment, so the device's actual size
                 ' is what gets stored per window number.
-                Taille_captue = objcam.Info_camera.CaptureInfo.FrameSize
-                Ini_ecriture_integer(Taille_captue.Width, My.Settings.Cam_resol_x, objcam.Info_camera.Numero_Objet_cam)
-                Ini_ecriture_integer(Taille_captue.Height, My.Settings.Cam_resol_y, objcam.Info_camera.Numero_Objet_cam)
+                Taille_capturee = objcam.Info_camera.CaptureInfo.FrameSize
+                Ini_ecriture_integer(Taille_capturee.Width, My.Settings.Cam_resol_x, objcam.Info_camera.Numero_Objet_cam)
+                Ini_ecriture_integer(Taille_capturee.Height, My.Settings.Cam_resol_y, objcam.Info_camera.Numero_Objet_cam)
                 My.Settings.Save()
-                objcam.Info_camera.Resolution = Taille_captue
+                objcam.Info_camera.Resolution = Taille_capturee
                 objcam.Info_camera.Camera_on = True
                 ' The handler is attached to the new Capture object each time one is created.
                 AddHandler objcam.Info_camera.CaptureInfo.FrameCaptureComplete, AddressOf objcam.NewCaptureReady
