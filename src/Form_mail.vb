@@ -14,7 +14,7 @@ Class Form_mail
         My.Settings.MAIL_To_4 = To_4.Text
         My.Settings.MAIL_To_5 = To_5.Text
         ' Each checkbox is stored by position 1 to 5 in MAIL_Picture; these positions must match
-        ' the ones read in Form_mail_Activated.
+        ' the ones read in Form_mail_VisibleChanged.
         Ini_ecriture_bool(Picture_1.Checked, My.Settings.MAIL_Picture, 1)
         Ini_ecriture_bool(Picture_2.Checked, My.Settings.MAIL_Picture, 2)
         Ini_ecriture_bool(Picture_3.Checked, My.Settings.MAIL_Picture, 3)
@@ -34,7 +34,7 @@ Class Form_mail
     ''' saved settings on every showing and edits not yet saved stay while the user visits another
     ''' window.
     ''' </summary>
-    Private Sub Form_mail_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Private Sub Form_mail_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then Exit Sub
         Subject.Text = CStr(Lecture_init("Mail", "Subject"))
         From_mail.Text = CStr(Lecture_init("Mail", "From"))

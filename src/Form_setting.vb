@@ -16,7 +16,7 @@ Public Class Form_setting
     ''' the user visits another window. A setting string that matches none of the options leaves the
     ''' radio buttons as they were.
     ''' </summary>
-    Private Sub Form_identite_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Private Sub Form_identite_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then Exit Sub
         TextBox_utilisateur.Text = My.Settings.Nom_utilisateur
 
