@@ -58,19 +58,19 @@ Public Class Form_FTP
     End Sub
 
     Private Sub Form_FTP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.Text = CStr(Lecture_init("FTP", "Form_FTP"))
-        Me.G_FTP_para.Text = CStr(Lecture_init("FTP", "G_FTP_para"))
-        Me.L_serveur.Text = CStr(Lecture_init("FTP", "Server"))
-        Me.L_username.Text = CStr(Lecture_init("FTP", "Username"))
-        Me.L_password.Text = CStr(Lecture_init("FTP", "Password"))
-        Me.L_directory.Text = CStr(Lecture_init("FTP", "Directory"))
-        Me.Label1.Text = CStr(Lecture_init("FTP", "Ex_server"))
-        Me.Label2.Text = CStr(Lecture_init("FTP", "Ex_directory"))
-        Me.Test_ftp.Text = CStr(Lecture_init("FTP", "Test_FTP"))
-        Me.L_maxi.Text = CStr(Lecture_init("FTP", "Picture_maxi"))
-        Me.FTP_send.Text = CStr(Lecture_init("FTP", "Send"))
-        Me.OK.Text = CStr(Lecture_init("Click", "OK"))
-        Me.Cancel.Text = CStr(Lecture_init("Click", "Cancel"))
+        Me.Text = Lecture_init("FTP", "Form_FTP")
+        Me.G_FTP_para.Text = Lecture_init("FTP", "G_FTP_para")
+        Me.L_serveur.Text = Lecture_init("FTP", "Server")
+        Me.L_username.Text = Lecture_init("FTP", "Username")
+        Me.L_password.Text = Lecture_init("FTP", "Password")
+        Me.L_directory.Text = Lecture_init("FTP", "Directory")
+        Me.Label1.Text = Lecture_init("FTP", "Ex_server")
+        Me.Label2.Text = Lecture_init("FTP", "Ex_directory")
+        Me.Test_ftp.Text = Lecture_init("FTP", "Test_FTP")
+        Me.L_maxi.Text = Lecture_init("FTP", "Picture_maxi")
+        Me.FTP_send.Text = Lecture_init("FTP", "Send")
+        Me.OK.Text = Lecture_init("Click", "OK")
+        Me.Cancel.Text = Lecture_init("Click", "Cancel")
 
     End Sub
     Private Sub Form_parametre_FTP_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

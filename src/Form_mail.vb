@@ -36,15 +36,15 @@ Class Form_mail
     ''' </summary>
     Private Sub Form_mail_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then Exit Sub
-        Subject.Text = CStr(Lecture_init("Mail", "Subject"))
-        From_mail.Text = CStr(Lecture_init("Mail", "From"))
-        SMTP.Text = CStr(Lecture_init("Mail", "SMTP"))
-        Tempo.Text = CStr(Lecture_init("Mail", "Tempo"))
-        To_mail.Text = CStr(Lecture_init("Mail", "To_mail"))
-        Attach_picture.Text = CStr(Lecture_init("Mail", "Attach_picture"))
-        Me.Text = CStr(Lecture_init("Mail", "Form_mail"))
-        OK.Text = CStr(Lecture_init("Click", "OK"))
-        Cancel.Text = CStr(Lecture_init("Click", "Cancel"))
+        Subject.Text = Lecture_init("Mail", "Subject")
+        From_mail.Text = Lecture_init("Mail", "From")
+        SMTP.Text = Lecture_init("Mail", "SMTP")
+        Tempo.Text = Lecture_init("Mail", "Tempo")
+        To_mail.Text = Lecture_init("Mail", "To_mail")
+        Attach_picture.Text = Lecture_init("Mail", "Attach_picture")
+        Me.Text = Lecture_init("Mail", "Form_mail")
+        OK.Text = Lecture_init("Click", "OK")
+        Cancel.Text = Lecture_init("Click", "Cancel")
         T_subject.Text = My.Settings.MAIL_subject
         T_from.Text = My.Settings.MAIL_from
         T_SMTP.Text = My.Settings.MAIL_SMTP

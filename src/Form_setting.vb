@@ -153,7 +153,7 @@ Public Class Form_setting
         Dim key As RegistryKey
         ' ajout d'une entrée "monApplication"=" c:\monapplication.exe" dans
         ' "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run"
-        apath = My.Application.Info.DirectoryPath.ToString + "\" + My.Application.Info.AssemblyName + ".exe"
+        apath = My.Application.Info.DirectoryPath + "\" + My.Application.Info.AssemblyName + ".exe"
         ' This is the per-user Run key, opened writable. The value name is the assembly name, so a
         ' new path overwrites the old entry.
         key = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
