@@ -147,10 +147,10 @@ Public Class Form_click
         Dim i, j, m As Integer
         Dim fichier As StreamWriter
 
-        Dim Masque As String
-        Masque = Directory.GetCurrentDirectory & "\image"
+        Dim Repertoire_image As String
+        Repertoire_image = Directory.GetCurrentDirectory & "\image"
 
-        ficimage = Masque & "\" & "Masque_Cam" & La_webcam_choisi.Info_camera.Numero_Objet_cam.ToString & ".txt"
+        ficimage = Repertoire_image & "\" & "Masque_Cam" & La_webcam_choisi.Info_camera.Numero_Objet_cam.ToString & ".txt"
 
 
         ' Sensitivity and startup delay are stored only while detection is checked; otherwise the
