@@ -113,8 +113,6 @@ Module Fonctions
 
         value = xml_file.Read(champ, form_name, Repertoire_racine & "\" & Fichier_langue)
 
-        xml_file = Nothing
-
         ' A missing entry returns the key with a star, e.g. "Nom*", so untranslated text stays
         ' visible.
         If value = "" Then

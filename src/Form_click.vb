@@ -57,8 +57,7 @@ Public Class Form_click
         ' the blank bitmap.
         If Me.Picture_masque.Image IsNot Nothing Then Bmap = Me.Picture_masque.Image
 
-        Dim Col As New Color
-        Col = Color.FromArgb(5, 130, 130, 130)
+        Dim Col As Color = Color.FromArgb(5, 130, 130, 130)
 
         ' A False cell is masked and is painted grey. Cell (i, j) covers pixels 4i..4i+3 by
         ' 4j..4j+3, so i = 39 ends at pixel 159.
@@ -268,8 +267,7 @@ Public Class Form_click
             Dim Bmap As New Bitmap(160, 120)
             If Me.Picture_masque.Image IsNot Nothing Then Bmap = Me.Picture_masque.Image
 
-            Dim Col As New Color
-            Col = Color.FromArgb(5, 130, 130, 130)
+            Dim Col As Color = Color.FromArgb(5, 130, 130, 130)
             '' Calcul de l'image masque par carré de 4 pixels x 4 pixels
             For i = X0 To X1
 

@@ -218,7 +218,6 @@ Public Class Form_send_photo
         Dim inactivite As Integer = 0
         Dim lastIp As LASTINPUTINFO
         lastIp = New LASTINPUTINFO()
-        inactivite = 0
         ' GetLastInputInfo requires cbSize to be set to the structure size before the call.
         lastIp.cbSize = Marshal.SizeOf(lastIp)
         If (GetLastInputInfo(lastIp)) Then

@@ -183,7 +183,7 @@ Public Class Form_setting
     End Sub
     Private Sub lancement_camera()
 
-        Dim nbcol, nbligne, ligne, col, nbmax As Integer, nbcam_connect As Integer, s As String
+        Dim nbcol, nbligne, ligne, col, nbmax As Integer, nbcam_connect As Integer
 
         nbcam_connect = Dispositivos_video.VideoInputDevices.Count
         Me.ComboBox1.Items.Clear()
@@ -245,8 +245,7 @@ Public Class Form_setting
                 ' In a freed slot, the Cam_select entry becomes -1, the Cam_driver entry "-" and
                 ' the name the default "Camera N".
                 Ini_ecriture_integer(-1, My.Settings.Cam_select, I)
-                s = "-"
-                Ini_ecriture_string(s, My.Settings.Cam_driver, I)
+                Ini_ecriture_string("-", My.Settings.Cam_driver, I)
 
                 Select Case I
                     Case 1
@@ -327,10 +326,8 @@ Public Class Form_setting
             If Objet_cam_exist(I) Then
                 ' Taille_objet runs first so the measured sizes are current.
                 Objet_cam(I).Taille_objet()
-                tmp = 0
                 tmp = Objet_cam(I).Top + Objet_cam(I).Height
                 If tmp > taille_y Then taille_y = tmp
-                tmp = 0
                 tmp = Objet_cam(I).Left + Objet_cam(I).Width
                 If tmp > taille_x Then taille_x = tmp
             End If

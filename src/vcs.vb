@@ -32,7 +32,7 @@ Public Class vcs
     Private Sub vcs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Journal_on = True
         ' CreateDirectory leaves an existing photo folder as it is.
-        Dim Rep_depart As DirectoryInfo = Directory.CreateDirectory(Repertoire_photos)
+        Directory.CreateDirectory(Repertoire_photos)
         Me.Text = SplashScreen1.ApplicationTitle.Text
         NotifyIcon1.Text = Me.Text
         Form_setting.Visible = False
